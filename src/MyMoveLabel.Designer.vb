@@ -1,0 +1,4 @@
+Partial Class MyMoveLabel
+    Inherits System.Windows.Forms.Label
+
+End Class
