@@ -24,7 +24,7 @@ Public Class TemplateFileTests
 
     ''' <summary>Clicks a save button, answers the file dialog if one opens, and returns the message shown.</summary>
     Private Shared Function Save(form As 打印模板, button As String, Optional path As String = Nothing) As String
-        Dim dialog = If(path Is Nothing, Nothing, AnswerFileDialog(path))
+        If path IsNot Nothing Then AnswerFileDialog(path)
         Dim message As String = Nothing
         Answer(Of 提示)("Button1", Sub(m) message = m)
         ToolbarClick(form, button)

@@ -90,7 +90,7 @@ Module Ui
     End Function
 
     ''' <summary>Once an open form matches, stops polling and hands it to answer.</summary>
-    Function WhenShown(match As Func(Of Form, Boolean), answer As Action(Of Form)) As Timer
+    Sub WhenShown(match As Func(Of Form, Boolean), answer As Action(Of Form))
         Dim t As New Timer With {.Interval = 50}
         AddHandler t.Tick, Sub()
                                Dim found As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(match)
@@ -100,26 +100,25 @@ Module Ui
                                End If
                            End Sub
         t.Start()
-        Return t
-    End Function
+    End Sub
 
     ''' <summary>Presses the named control of the next dialog of type T, after reading its message.</summary>
-    Function Answer(Of T As Form)(control As String, Optional message As Action(Of String) = Nothing) As Timer
-        Return WhenShown(Function(f) TypeOf f Is T, Sub(f)
-                                                        If message IsNot Nothing Then message(Find(Of Label)(f, "Label1").Text)
-                                                        Click(Find(Of Control)(f, control))
-                                                    End Sub)
-    End Function
+    Sub Answer(Of T As Form)(control As String, Optional message As Action(Of String) = Nothing)
+        WhenShown(Function(f) TypeOf f Is T, Sub(f)
+                                                 If message IsNot Nothing Then message(Find(Of Label)(f, "Label1").Text)
+                                                 Click(Find(Of Control)(f, control))
+                                             End Sub)
+    End Sub
 
     ''' <summary>Types path into the next open or save file dialog and accepts it, then runs after.</summary>
-    Function AnswerFileDialog(path As String, Optional after As Action = Nothing) As Timer
-        Return WhenShown(Function(f) TypeOf f IsNot 打印模板 AndAlso f.Controls.OfType(Of ComboBox)().Any(),
-                         Sub(f)
-                             f.Controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = path
-                             f.Controls.OfType(Of Button)().First(Function(b) b.Text = "Open" OrElse b.Text = "Save").PerformClick()
-                             If after IsNot Nothing Then after()
-                         End Sub)
-    End Function
+    Sub AnswerFileDialog(path As String, Optional after As Action = Nothing)
+        WhenShown(Function(f) TypeOf f IsNot 打印模板 AndAlso f.Controls.OfType(Of ComboBox)().Any(),
+                  Sub(f)
+                      f.Controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = path
+                      f.Controls.OfType(Of Button)().First(Function(b) b.Text = "Open" OrElse b.Text = "Save").PerformClick()
+                      If after IsNot Nothing Then after()
+                  End Sub)
+    End Sub
 
     Function TempTemplatePath() As String
         Return IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".ZZL")
