@@ -128,6 +128,8 @@ Public Class MyMoveLabel
     End Sub
     Private Sub 移除ToolStripMenuItem1_Click(ByVal sender As Object, ByVal e As EventArgs)
         Me.Text = ""
+        ' A picture is saved whenever its label has an Image, so a removed one drops it.
+        Me.Image = Nothing
         ' Disposing also takes the label off its parent.
         Me.Dispose()
 

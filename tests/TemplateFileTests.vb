@@ -112,11 +112,13 @@ Public Class TemplateFileTests
             LeftPresses(page, New Point(10, 10), New Point(200, 10), New Point(10, 100), New Point(200, 100))
             ChooseTool(form, 3)
             LeftPresses(page, New Point(50, 101))
-            AddItems(form, 4, 4, 4, 8)
+            AddItems(form, 4, 4, 4, 8, 8)
             Dim items = Labels(form)
             items(0).Text = "保留"
             items(1).Text = ""
             items(2).ContextMenuStrip.Items(0).PerformClick()
+            items(4).Image = New Bitmap(4, 4)
+            items(4).ContextMenuStrip.Items(0).PerformClick()
 
             Dim path = TempTemplatePath()
             Save(form, "btnSave", path)
