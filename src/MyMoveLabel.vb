@@ -130,7 +130,8 @@ Public Class MyMoveLabel
         Me.Text = ""
         ' A picture is saved whenever its label has an Image, so a removed one drops it.
         Me.Image = Nothing
-        ' Disposing also takes the label off its parent.
+        ' Disposing also takes the label off its parent. Its own menu is not a child, so it goes too.
+        MyContextMenuStrip.Dispose()
         Me.Dispose()
 
 

@@ -136,8 +136,8 @@ Public Class PngButtonLableLong
 
 
     ''' <summary>
-    ''' This is the screen point of the pressed element's top-left corner, taken at mouse-down. For
-    ''' example, a cursor at (500,300) with e at (20,10) gives (480,290).
+    ''' This is the screen point of the control's top-left corner, taken at mouse-down, also when a
+    ''' child label or panel was pressed, since quyunei compares it with the control's own size.
     ''' </summary>
     Private chazhi As Point  '差值
     ''' <summary>
@@ -153,8 +153,7 @@ Public Class PngButtonLableLong
         ' The pressed image stays until MouseUp finds the release point inside the bounds, or
         ' until MouseLeave fires.
         Me.BackgroundImage = CBtnanxia
-        chazhi.X = Cursor.Position.X - e.X
-        chazhi.Y = Cursor.Position.Y - e.Y
+        chazhi = Me.PointToScreen(Point.Empty)
         RaiseEvent PngButtonLable_MouseDown(sender, e)
     End Sub
     ''' <summary>

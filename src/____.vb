@@ -281,6 +281,7 @@ Public Class 打印模板
         If mymiandandata.data(i).onfoo And mymiandandata.data(i).meleixing = "线条" Then
           Dim p As Pen = New Pen(Color.Black)
           g.DrawLine(p, mymiandandata.data(i).qidian, mymiandandata.data(i).zhongdian)
+          p.Dispose()
         End If
       Next
       '情况2 鼠标画笔
@@ -289,6 +290,7 @@ Public Class 打印模板
         ' is shown only while a line is pending.
         Dim p As Pen = New Pen(Color.Black)
         g.DrawLine(p, huaxianqidian, weizhi)
+        p.Dispose()
       End If
       '情况3橡皮擦
       For i As Int64 = 1 To zujian_zongshu
@@ -320,12 +322,17 @@ Public Class 打印模板
           If Math.Abs(ddd) <= 2 Then
             Dim myredp As Pen = New Pen(Color.Red)
             g.DrawLine(myredp, mymiandandata.data(i).qidian, mymiandandata.data(i).zhongdian)
+            myredp.Dispose()
             Exit For
           End If
         End If
       Next
+      g.Dispose()
       '加载背景
+      ' The page keeps only the newest overlay, so the one it replaces is freed.
+      Dim oldimage As Image = Panel4.BackgroundImage
       Panel4.BackgroundImage = myimage
+      If oldimage IsNot Nothing Then oldimage.Dispose()
     Catch ex As Exception
 
     End Try
@@ -535,7 +542,7 @@ Public Class 打印模板
             Case Is = "二维条码"
               If mymiandandata.data(i).meduiyinglie <> "" Then
                 mymiandandata.data(i).mylable = New MyMoveLabel()       '创建对象
-                mymiandandata.data(i).mylable.BackColor = Color.Pink '设置颜色
+                mymiandandata.data(i).mylable.BackColor = Color.Peru '设置颜色
                 Panel4.Controls.Add(mymiandandata.data(i).mylable)
                 mymiandandata.data(i).mylable.AutoSize = False
                 mymiandandata.data(i).mylable.MyObject = Me
@@ -851,15 +858,17 @@ Public Class 打印模板
   ''' as No.
   ''' </summary>
   Public Function querentishi(ByVal mystr As String) As Boolean
-    Dim xiaoxitishi As New 确认提示(mystr, "确认提示")
-    If xiaoxitishi.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
-      Return True
-    Else
-      Return False
-    End If
+    Using xiaoxitishi As New 确认提示(mystr, "确认提示")
+      If xiaoxitishi.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
+        Return True
+      Else
+        Return False
+      End If
+    End Using
   End Function
   Public Sub tishi(ByVal mystr As String)
-    Dim xiaoxitishi As New 提示(mystr, "提示")
-    xiaoxitishi.ShowDialog()
+    Using xiaoxitishi As New 提示(mystr, "提示")
+      xiaoxitishi.ShowDialog()
+    End Using
   End Sub
 End Class

@@ -43,6 +43,12 @@ Public Class MainWindowTests
             Assert.Single(Lines(form))
             LeftPresses(page, New Point(90, 10))
             Assert.Equal({New Point(60, 60), New Point(90, 10)}, Lines(form)(1))
+
+            ' Each move over the page redraws the overlay and frees the one it replaces.
+            Dim overlay As Image = page.BackgroundImage
+            Mouse(page, "Move", MouseButtons.None, 5, 5)
+            Assert.NotSame(overlay, page.BackgroundImage)
+            Assert.Throws(Of ArgumentException)(Function() overlay.Width)
         End Using
     End Sub
 
