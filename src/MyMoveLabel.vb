@@ -180,7 +180,7 @@ Public Class MyMoveLabel
     ''' This second MouseMove handler only ever sets BottomRight or None. Hovering near the other
     ''' edges and corners leaves the direction as it was. Both handlers run on the same event.
     ''' </summary>
-    Private Sub StatusStrip1_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseMove
+    Private Sub SetResizeDir_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseMove
         If e.Location.X < BorderWidth AndAlso e.Location.Y < BorderWidth Then
 
         ElseIf e.Location.X < BorderWidth AndAlso e.Location.Y > Me.Height - BorderWidth Then

@@ -134,7 +134,7 @@ Public Class 打印模板
   ''' therefore arms item 1 before a drag starts. DoDragDrop blocks until the drop has been handled,
   ''' and afterwards the value is set to 1 again.
   ''' </summary>
-  Private Sub PngButtonLableLong4_PngButtonLable_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PngButtonLableLong4.PngButtonLable_MouseMove
+  Private Sub PngButtonLableLong4_PngButtonLable_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PngButtonLableLong4.PngButtonLable_MouseMove
     If e.Button = MouseButtons.Left Then
       '执行拖拽
       PngButtonLableLong4.DoDragDrop(PngButtonLableLong4, DragDropEffects.Copy Or DragDropEffects.Move)
@@ -144,7 +144,7 @@ Public Class 打印模板
   End Sub
 #End Region
 #Region "对应列项 字段"
-  Private Sub PngButtonLableLong5_PngButtonLable_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PngButtonLableLong5.PngButtonLable_MouseMove
+  Private Sub PngButtonLableLong5_PngButtonLable_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PngButtonLableLong5.PngButtonLable_MouseMove
     If e.Button = MouseButtons.Left Then
       '执行拖拽
       PngButtonLableLong5.DoDragDrop(PngButtonLableLong5, DragDropEffects.Copy Or DragDropEffects.Move)
@@ -154,7 +154,7 @@ Public Class 打印模板
   End Sub
 #End Region
 #Region "一维条码 字段"
-  Private Sub PngButtonLableLong6_PngButtonLable_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PngButtonLableLong6.PngButtonLable_MouseMove
+  Private Sub PngButtonLableLong6_PngButtonLable_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PngButtonLableLong6.PngButtonLable_MouseMove
     If e.Button = MouseButtons.Left Then
       '执行拖拽
       PngButtonLableLong6.DoDragDrop(PngButtonLableLong6, DragDropEffects.Copy Or DragDropEffects.Move)
@@ -164,7 +164,7 @@ Public Class 打印模板
   End Sub
 #End Region
 #Region "二维条码 字段"
-  Private Sub PngButtonLableLong7_PngButtonLable_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PngButtonLableLong7.PngButtonLable_MouseMove
+  Private Sub PngButtonLableLong7_PngButtonLable_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PngButtonLableLong7.PngButtonLable_MouseMove
     If e.Button = MouseButtons.Left Then
       '执行拖拽
       PngButtonLableLong7.DoDragDrop(PngButtonLableLong7, DragDropEffects.Copy Or DragDropEffects.Move)
@@ -174,7 +174,7 @@ Public Class 打印模板
   End Sub
 #End Region
 #Region "图片 字段"
-  Private Sub PngButtonLableLong8_PngButtonLable_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PngButtonLableLong8.PngButtonLable_MouseMove
+  Private Sub PngButtonLableLong8_PngButtonLable_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PngButtonLableLong8.PngButtonLable_MouseMove
     If e.Button = MouseButtons.Left Then
       '执行拖拽
       PngButtonLableLong8.DoDragDrop(PngButtonLableLong8, DragDropEffects.Copy Or DragDropEffects.Move)
@@ -636,8 +636,8 @@ Public Class 打印模板
       SaveMoBan(dakailujing)
     Else
       Dim dakailujing_bendi As String = ""
-      Dim myopenFileDialog_bendi As New SaveFileDialog
-      With myopenFileDialog_bendi
+      Dim mysaveFileDialog_bendi As New SaveFileDialog
+      With mysaveFileDialog_bendi
         .RestoreDirectory = True
         .AddExtension = True
         .DefaultExt = "ZZL"
@@ -724,8 +724,8 @@ Public Class 打印模板
   Private Sub btnSaveAs_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveAs.Click
     '另存为
     Dim dakailujing_bendi As String = ""
-    Dim myopenFileDialog_bendi As New SaveFileDialog
-    With myopenFileDialog_bendi
+    Dim mysaveFileDialog_bendi As New SaveFileDialog
+    With mysaveFileDialog_bendi
       '最后一次运行目录
       .RestoreDirectory = True
       .AddExtension = True
@@ -771,7 +771,7 @@ Public Class 打印模板
     huaxianonfoo = False
   End Sub
   '---------------------------------------
-  Private Sub PngButtonLableLong4_PngButtonLable_MouseClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles PngButtonLableLong4.PngButtonLable_MouseDoubleClick
+  Private Sub PngButtonLableLong4_PngButtonLable_MouseDoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles PngButtonLableLong4.PngButtonLable_MouseDoubleClick
     '固定字符
     Dim n As Int64 = UBound(mymiandandata.data)
     ReDim Preserve mymiandandata.data(n + 1)
@@ -787,7 +787,7 @@ Public Class 打印模板
     mymiandandata.data(n + 1).mylable.AutoSize = False
     mymiandandata.data(n + 1).mylable.MyObject = Me
   End Sub
-  Private Sub PngButtonLableLong5_PngButtonLable_MouseClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles PngButtonLableLong5.PngButtonLable_MouseDoubleClick
+  Private Sub PngButtonLableLong5_PngButtonLable_MouseDoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles PngButtonLableLong5.PngButtonLable_MouseDoubleClick
     '对应列项
     Dim n As Int64 = UBound(mymiandandata.data)
     ReDim Preserve mymiandandata.data(n + 1)
@@ -802,7 +802,7 @@ Public Class 打印模板
     mymiandandata.data(n + 1).mylable.AutoSize = False
     mymiandandata.data(n + 1).mylable.MyObject = Me
   End Sub
-  Private Sub PngButtonLableLong6_PngButtonLable_MouseClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles PngButtonLableLong6.PngButtonLable_MouseDoubleClick
+  Private Sub PngButtonLableLong6_PngButtonLable_MouseDoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles PngButtonLableLong6.PngButtonLable_MouseDoubleClick
     '一维条码
     Dim n As Int64 = UBound(mymiandandata.data)
     ReDim Preserve mymiandandata.data(n + 1)
@@ -818,7 +818,7 @@ Public Class 打印模板
     mymiandandata.data(n + 1).mylable.AutoSize = False
     mymiandandata.data(n + 1).mylable.MyObject = Me
   End Sub
-  Private Sub PngButtonLableLong7_PngButtonLable_MouseClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles PngButtonLableLong7.PngButtonLable_MouseDoubleClick
+  Private Sub PngButtonLableLong7_PngButtonLable_MouseDoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles PngButtonLableLong7.PngButtonLable_MouseDoubleClick
     '二维条码
     Dim n As Int64 = UBound(mymiandandata.data)
     ReDim Preserve mymiandandata.data(n + 1)
@@ -834,7 +834,7 @@ Public Class 打印模板
     mymiandandata.data(n + 1).mylable.AutoSize = False
     mymiandandata.data(n + 1).mylable.MyObject = Me
   End Sub
-  Private Sub PngButtonLableLong8_PngButtonLable_MouseClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles PngButtonLableLong8.PngButtonLable_MouseDoubleClick
+  Private Sub PngButtonLableLong8_PngButtonLable_MouseDoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles PngButtonLableLong8.PngButtonLable_MouseDoubleClick
     '图片
     Dim n As Int64 = UBound(mymiandandata.data)
     ReDim Preserve mymiandandata.data(n + 1)
