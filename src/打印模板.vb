@@ -1,5 +1,4 @@
 Imports System.Windows.Forms
-Imports mypublic
 Imports System.Drawing.Drawing2D
 Imports System.Drawing.Imaging
 Imports System.Drawing.Printing
